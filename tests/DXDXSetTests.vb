@@ -84,8 +84,7 @@ Public Class DXDXSetTests
 
     <Fact>
     Public Sub RunWritesTheSortedAndTheFilteredList()
-        Click("Button1", "Open", list)
-        Click("Button3", "OK")
+        LoadAndRun(list)
         Assert.Equal(Tabbed("500.00 a 100 b c B 3 27", "1000.00 a 900 b c A 4 4", "1000.02 a 200 b c A 9 9", "1000.05 a 400 b c A 2 2"), Output("list_Sorted"))
         Assert.Equal(Tabbed("500.00 a 100 b c B 3 27", "1000.00 a 900 b c A 4 4", "1000.02 a 200 b c A 9 9"), Output("list_Filtered"))
     End Sub
