@@ -49,13 +49,13 @@ Public Class DXDXSet
         dt = Val(ComboBox2.Text)
     End Sub
     Private Sub ComboBox3_Text_change() Handles ComboBox3.TextChanged
-        rs = Asc(ComboBox3.Text) - 64
+        If ComboBox3.Text <> "" Then rs = Asc(ComboBox3.Text) - 64
     End Sub
     Private Sub ComboBox4_Text_change() Handles ComboBox4.TextChanged
         cs = Val(ComboBox4.Text)
     End Sub
     Private Sub ComboBox5_Text_change() Handles ComboBox5.TextChanged
-        re = Asc(ComboBox5.Text) - 64
+        If ComboBox5.Text <> "" Then re = Asc(ComboBox5.Text) - 64
     End Sub
     Private Sub ComboBox6_Text_change() Handles ComboBox6.TextChanged
         ce = Val(ComboBox6.Text)
@@ -65,7 +65,7 @@ Public Class DXDXSet
         fdlg.InitialDirectory = "My documents"
         fdlg.Multiselect = False
         fdlg.Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
-        fdlg.ShowDialog()
+        If fdlg.ShowDialog() <> DialogResult.OK Then Exit Sub
         filename1 = fdlg.FileName
         FileOpen(1, filename1, OpenMode.Input)
 
@@ -83,8 +83,8 @@ Public Class DXDXSet
         FileClose(1)
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If filename1 = "" Then Exit Sub
         filename2 = Mid(filename1, 1, Len(filename1) - 4) & "_Sorted.txt"
-        FileOpen(2, filename2, OpenMode.Output)
         For i = 1 To nu
             lm = Split(lu(i), vbTab)
             m(i) = Val(lm(0))
@@ -93,7 +93,8 @@ Public Class DXDXSet
             ' Fraction number counts wells row by row from the first spot, 24 per row. With a
             ' first spot of A1, a peak at B3 gives (2-1)*24 + 3 - 1 + 1 = 27.
             f = (r - rs) * 24 + c - cs + 1
-            lu(i) = lu(i) & vbTab & Format(f, "####")
+            ReDim Preserve lm(6)
+            lu(i) = Join(lm, vbTab) & vbTab & Format(f, "####")
         Next
         For i = 1 To nu
             min = m(i)
@@ -110,6 +111,7 @@ Public Class DXDXSet
             lu(imin) = lu(i)
             lu(i) = line1
         Next
+        FileOpen(2, filename2, OpenMode.Output)
         For i = 1 To nu
             PrintLine(2, lu(i))
         Next

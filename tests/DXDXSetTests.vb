@@ -77,6 +77,7 @@ Public Class DXDXSetTests
 
     <Fact>
     Public Sub LoadReadsEveryLineOfTheChosenList()
+        Click("Button1", "Cancel")
         Click("Button1", "Open", list)
         LoadAndRun(Write("other", "700.1 a 5 b c A 1", "600.2 a 6 b c A 3", "650.3 a 7 b c C 2"))
         Assert.Equal(Tabbed("600.2 a 6 b c A 3 3", "650.3 a 7 b c C 2 50", "700.1 a 5 b c A 1 1"), Output("other_Sorted"))
@@ -84,6 +85,7 @@ Public Class DXDXSetTests
 
     <Fact>
     Public Sub RunWritesTheSortedAndTheFilteredList()
+        CType(form.Controls("Button3"), Button).PerformClick()
         LoadAndRun(list)
         Assert.Equal(Tabbed("500.00 a 100 b c B 3 27", "1000.00 a 900 b c A 4 4", "1000.02 a 200 b c A 9 9", "1000.05 a 400 b c A 2 2"), Output("list_Sorted"))
         Assert.Equal(Tabbed("500.00 a 100 b c B 3 27", "1000.00 a 900 b c A 4 4", "1000.02 a 200 b c A 9 9"), Output("list_Filtered"))
@@ -97,9 +99,11 @@ Public Class DXDXSetTests
 
         Box("ComboBox1").Text = "100"
         Box("ComboBox2").Text = "7"
-        LoadAndRun(list)
+        Click("Button3", "OK")
         Assert.Equal(Tabbed("500.00 a 100 b c B 3 27", "1000.00 a 900 b c A 4 4"), Output("list_Filtered"))
 
+        Box("ComboBox3").Text = ""
+        Box("ComboBox5").Text = ""
         Box("ComboBox4").Text = "2"
         LoadAndRun(list)
         Assert.Equal({"26", "3", "8", "1"}, Output("list_Sorted").Select(Function(l) l.Split(vbTab).Last()))
