@@ -9,7 +9,7 @@ Public Class DXDXSet
     Dim lu(), lm() As String
     Dim ch As Boolean
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DXDXSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComboBox1.Items.Add("10")
         ComboBox1.Items.Add("50")
         ComboBox1.Items.Add("100")
