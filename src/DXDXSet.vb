@@ -30,11 +30,11 @@ Public Class DXDXSet
             ComboBox6.Items.Add(Str(i + 1))
         Next
         ComboBox1.Text = Str(ComboBox1.Items(2))
-        ComboBox2.Text = Str(ComboBox2.Items(2))
+        ComboBox2.Text = ComboBox2.Items(2)
         ComboBox3.Text = ComboBox3.Items(0)
-        ComboBox4.Text = Str(ComboBox4.Items(0))
+        ComboBox4.Text = ComboBox4.Items(0)
         ComboBox5.Text = ComboBox5.Items(1)
-        ComboBox6.Text = Str(ComboBox6.Items(23))
+        ComboBox6.Text = ComboBox6.Items(23)
         dd = Val(ComboBox1.Text)
         dt = Val(ComboBox2.Text)
         rs = Asc(ComboBox3.Text) - 64
